@@ -1,0 +1,2 @@
+Public Class Abertura
+End Class
