@@ -47,8 +47,8 @@ Public Class Form1
     Dim sURLMain As String = "https://aurora.example/"
     Dim sURLMain2 As String = "https://aurora-testserver.example/"
 
-    Dim sURLGITHUB1 As String = "https://raw.githubusercontent.com/example-user/---PRD/master/"
-    Dim sURLGITHUB2 As String = "https://raw.githubusercontent.com/example-user/---DEV/master/"
+    Dim sURLGITHUB1 As String = My.Settings.sURLGITHUB1
+    Dim sURLGITHUB2 As String = My.Settings.sURLGITHUB2
 
     Dim nomeDiretorio As String = "AURORA"
     Dim ExeNAME = ""
@@ -369,7 +369,7 @@ Public Class Form1
             arquivoUpdateCInfo = "update-server1c.inf"
             ATUALIZAR_JOGO.Enabled = True
         ElseIf Tipo = "CLIENT_EU" Then
-            arquivoUpdateInfo = "update-server1.inf"
+            arquivoUpdateInfo = "update-server2.inf"
             arquivoUpdateCInfo = "update-server2c.inf"
             ATUALIZAR_JOGO.Enabled = True
         Else
@@ -928,7 +928,7 @@ Public Class Form1
                 Dim subpastas As String() = Directory.GetDirectories(GetDiretorioClient)
                 For Each subpasta As String In subpastas
                     ' Verifica se a subpasta não é a pasta "update"
-                    If Not subpasta.EndsWith("\update", StringComparison.OrdinalIgnoreCase) Then
+                    If Not Path.GetFileName(subpasta).Equals("update", StringComparison.OrdinalIgnoreCase) Then
                         Directory.Delete(subpasta, True) ' O parâmetro True indica exclusão recursiva
                     End If
                 Next

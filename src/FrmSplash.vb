@@ -9,10 +9,10 @@ Public Class FrmSplash
     ''' Both download bases must end with a slash, because file names are appended to them with no
     ''' separator.
     ''' </summary>
-    Dim sURLGITHUB1 As String = "https://raw.githubusercontent.com/ixvovio/---PRD/master/"
-    Dim sURLGITHUB2 As String = "https://raw.githubusercontent.com/ixvovio/---DEV/master/"
+    Dim sURLGITHUB1 As String = My.Settings.sURLGITHUB1
+    Dim sURLGITHUB2 As String = My.Settings.sURLGITHUB2
 
-    Dim nomeDiretorio As String = "ZENSAFEN"
+    Dim nomeDiretorio As String = "AURORA"
     Dim appDataPath As String = Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)
     ''' <summary>
     ''' This is the client folder under the user's local application data. Everything below is

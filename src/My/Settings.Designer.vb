@@ -139,6 +139,24 @@ Namespace My
                 Me("sURL") = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://raw.githubusercontent.com/example-user/---PRD/master/")>  _
+        Public ReadOnly Property sURLGITHUB1() As String
+            Get
+                Return CType(Me("sURLGITHUB1"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://raw.githubusercontent.com/example-user/---DEV/master/")>  _
+        Public ReadOnly Property sURLGITHUB2() As String
+            Get
+                Return CType(Me("sURLGITHUB2"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
