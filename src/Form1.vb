@@ -1152,22 +1152,20 @@ Public Class Form1
 
     Private Sub btnProximo_Click(sender As Object, e As EventArgs)
         TimerBanner.Stop() ' Para o timer antes de reconfigurar
+        MostrarBannerAtual() ' indiceAtual já aponta para o próximo banner
         indiceAtual += 1
         If indiceAtual >= listaBanners.Count Then
             indiceAtual = 0
         End If
-        MostrarBannerAtual()
         AtualizarBolinhas()
         TimerBanner.Start() ' Reinicia o timer
     End Sub
 
     Private Sub btnAnterior_Click(sender As Object, e As EventArgs)
         TimerBanner.Stop() ' Para o timer antes de reconfigurar
-        indiceAtual -= 1
-        If indiceAtual < 0 Then
-            indiceAtual = listaBanners.Count - 1
-        End If
+        indiceAtual = (indiceAtual + listaBanners.Count - 2) Mod listaBanners.Count ' o exibido é indiceAtual - 1
         MostrarBannerAtual()
+        indiceAtual = (indiceAtual + 1) Mod listaBanners.Count
         AtualizarBolinhas()
         TimerBanner.Start() ' Reinicia o timer
     End Sub
