@@ -6,7 +6,7 @@ Public Class StartTests
     Public Sub ProgramStartsThroughSplashesIntoMainWindow()
         Dim exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Launcher.exe")
         Dim config = exe & ".config"
-        File.WriteAllText(config, Regex.Replace(File.ReadAllText(config), "<value>[^<]*---(PRD|DEV)/master/</value>", Function(m) $"<value>http://127.0.0.1:{Port}/{m.Groups(1).Value}/</value>"))
+        File.WriteAllText(config, Regex.Replace(File.ReadAllText(config), "<value>[^<]*(PRD|DEV)/[^<]*</value>", Function(m) $"<value>http://127.0.0.1:{Port}/{m.Groups(1).Value}/</value>"))
         Dim data = Path.Combine(Path.GetTempPath(), "launcher-tests", Guid.NewGuid().ToString("N"))
         Dim client = Path.Combine(data, "AURORA")
         Dim start As New ProcessStartInfo("mono", """" & exe & """") With {.UseShellExecute = False}
