@@ -77,10 +77,6 @@ Public Module Harness
         Return target.GetType().GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).Invoke(target, args)
     End Function
 
-    Public Function Field(target As Object, name As String) As Object
-        Return target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
-    End Function
-
     ''' <summary>Raises a control's event the way a user's input does (OnClick, OnMouseEnter, ...).</summary>
     Public Sub Raise(control As Control, onEvent As String, Optional e As EventArgs = Nothing)
         control.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(control, {If(e, EventArgs.Empty)})
