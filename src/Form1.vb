@@ -183,10 +183,13 @@ Public Class Form1
 
     Private Sub BaixarArquivo(caminhoLocal As String, url As String)
         Try
-            If File.Exists(caminhoLocal) Then
-                File.Delete(caminhoLocal)
+            Dim caminhoNovo As String = caminhoLocal & ".novo" ' a cópia atual só é trocada depois de um download que deu certo
+            If File.Exists(caminhoNovo) Then
+                File.Delete(caminhoNovo)
             End If
-            My.Computer.Network.DownloadFile(url, caminhoLocal)
+            My.Computer.Network.DownloadFile(url, caminhoNovo)
+            File.Delete(caminhoLocal)
+            File.Move(caminhoNovo, caminhoLocal)
         Catch ex As Exception
             MessageBox.Show("Erro ao baixar " & Path.GetFileName(caminhoLocal) & ": " & ex.Message)
         End Try
@@ -225,9 +228,8 @@ Public Class Form1
     Private Function CarregarImagemDeUrl(ByVal url As String) As Image
         Using client As New WebClient()
             Dim imagemData As Byte() = client.DownloadData(url)
-            Using ms As New MemoryStream(imagemData)
-                Return Image.FromStream(ms)
-            End Using
+            Dim ms As New MemoryStream(imagemData) ' a imagem usa o stream enquanto existir
+            Return Image.FromStream(ms)
         End Using
     End Function
 
@@ -442,7 +444,7 @@ Public Class Form1
 
             indexLinhas1 += 1
         Next
-        Label3.Text += counterNaoExistente.ToString()
+        Label3.Text += counterNaoExistente
     End Sub
 
 
@@ -474,6 +476,11 @@ Public Class Form1
         Dim baixadoArquivo = ListBox1.SelectedItem.ToString()
         ListBox1.Items.Remove(baixadoArquivo)
 
+        If e.Error IsNot Nothing Then
+            ' Um download que falhou não conta como baixado; as partes do instalador que faltarem o 7-Zip acusa
+            File.Delete(Path.Combine(GetDiretorioClient(), baixadoArquivo))
+            If Not baixadoArquivo.Contains("Instalador") Then MessageBox.Show("Erro ao baixar " & baixadoArquivo & ": " & e.Error.Message)
+        End If
 
         ' Verifica se o arquivo baixado é um .zip para iniciar a extração
         If baixadoArquivo.EndsWith(".zip", StringComparison.OrdinalIgnoreCase) Then
@@ -525,6 +532,7 @@ Public Class Form1
 "completed")
 
             Catch ex As Exception
+                MessageBox.Show("Erro ao extrair " & arquivoZip & ": " & ex.Message)
             End Try
         End If
 
@@ -960,6 +968,7 @@ Public Class Form1
         ListBox1.Items.Clear()
         ListBox1.Items.Insert(0, "ACABOU")
         CheckInstall = 0 ' Inicializa o contador
+        Label3.Text = 0
 
         ' Verifica os arquivos do instalador
         If Not VerificarArquivoLogCompleto("Instalador") Then
@@ -1134,6 +1143,7 @@ Public Class Form1
 
     Private Sub MostrarBannerAtual()
         Try
+            Dim imagemAnterior As Image = Banners.Image
             Dim bannerAtual As BannerInfo = listaBanners(indiceAtual)
             If bannerAtual.ImagemPath.StartsWith("http", StringComparison.OrdinalIgnoreCase) Then
                 Banners.Image = CarregarImagemDeUrl(bannerAtual.ImagemPath)
@@ -1143,6 +1153,7 @@ Public Class Form1
                     Banners.Image = Image.FromFile(caminhoImagem)
                 End If
             End If
+            If imagemAnterior IsNot Banners.Image Then imagemAnterior?.Dispose() ' libera a imagem trocada
             ' Atualizar bolinhas de navegação
             AtualizarBolinhas()
         Catch ex As Exception
@@ -1213,6 +1224,11 @@ Public Class Form1
         processo.StartInfo = startInfo
         processo.Start()
         processo.WaitForExit()
+        If processo.ExitCode <> 0 Then
+            ' Com a extração falha, os arquivos ficam e o log "completed" não é escrito
+            MsgBox("Erro ao extrair " & nomeArquivo & ": código " & processo.ExitCode)
+            Return
+        End If
 
         ' Exclui todos os arquivos .zXX relacionados
         Dim nomeBase As String = Path.GetFileNameWithoutExtension(nomeArquivo)

@@ -114,18 +114,21 @@ Public Class FrmSplash
     End Sub
 
     ''' <summary>
-    ''' Deletes any old copy first, so a failed download leaves no file rather than the previous
-    ''' one. Errors are shown and swallowed, so the remaining downloads still run.
+    ''' Downloads beside the old copy and replaces it only then, so a failed download keeps the
+    ''' previous one. Errors are shown and swallowed, so the remaining downloads still run.
     ''' </summary>
     Private Sub BaixarArquivo(caminhoLocal As String, url As String)
         Try
-            ' Se o arquivo já existir, deletá-lo antes de baixar o novo
-            If File.Exists(caminhoLocal) Then
-                File.Delete(caminhoLocal)
+            ' Baixa ao lado do arquivo atual, apagando antes uma sobra de download anterior
+            Dim caminhoNovo As String = caminhoLocal & ".novo"
+            If File.Exists(caminhoNovo) Then
+                File.Delete(caminhoNovo)
             End If
 
-            ' Baixar o arquivo diretamente do servidor e substituir
-            My.Computer.Network.DownloadFile(url, caminhoLocal)
+            ' Baixar o arquivo do servidor e só então substituir
+            My.Computer.Network.DownloadFile(url, caminhoNovo)
+            File.Delete(caminhoLocal)
+            File.Move(caminhoNovo, caminhoLocal)
         Catch ex As Exception
             MessageBox.Show("Erro ao baixar " & Path.GetFileName(caminhoLocal) & ": " & ex.Message)
         End Try

@@ -46,6 +46,23 @@ Public Class ClientTests
     End Sub
 
     <Fact>
+    Public Sub FailedDownloadsAreReportedAndInstallNothing()
+        Dim folder = Path.Combine(NewClient(), "CLIENT_PT_BR")
+        Using form = OpenLauncher()
+            form.PLAY_NOW.PerformClick()
+            form.sURLGITHUB.Text = Base1 & "missing/"
+            WithDialogs(Sub()
+                            form.ATUALIZAR_JOGO.PerformClick()
+                            Assert.True(Pump(60000, Function() form.ABRIR_JOGO.Visible), "the download did not finish")
+                        End Sub)
+            Assert.Equal({"Erro ao baixar data/world.dat: ", "Erro ao baixar client.ini: ", "Erro ao extrair Instalador.zip: "}, Messages.Select(Function(m) m.Substring(0, m.IndexOf(": ") + 2)))
+            Assert.Empty(Directory.GetFiles(folder))
+            Assert.Empty(Directory.GetFiles(Path.Combine(folder, "data")))
+            Assert.False(File.Exists(Path.Combine(folder, "update", "Instalador.log")))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PlayStartsTheClientAndCloses()
         Dim folder = Installed(NewClient())
         Dim form = OpenLauncher()
