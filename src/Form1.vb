@@ -196,7 +196,7 @@ Public Class Form1
     End Sub
 
 
-    Public Function baixarBanner()
+    Public Sub baixarBanner()
         Dim timestamp As String = "?v=" & DateTime.Now.Ticks.ToString()
 
         Try
@@ -212,8 +212,8 @@ Public Class Form1
         Catch ex As Exception
         End Try
 
-    End Function
-    Public Function baixarFileVersion()
+    End Sub
+    Public Sub baixarFileVersion()
         Dim timestamp As String = "?v=" & DateTime.Now.Ticks.ToString()
 
         Try
@@ -224,7 +224,7 @@ Public Class Form1
         Catch ex As Exception
         End Try
 
-    End Function
+    End Sub
     Private Function CarregarImagemDeUrl(ByVal url As String) As Image
         Using client As New WebClient()
             Dim imagemData As Byte() = client.DownloadData(url)
@@ -1255,7 +1255,7 @@ Public Class Form1
 "completed")
     End Sub
 
-    Public Function chamaLanguage(Client As String) As Object
+    Public Sub chamaLanguage(Client As String)
 
         If Client = "PT" Then
 
@@ -1305,7 +1305,7 @@ Public Class Form1
         End If
 
 
-    End Function
+    End Sub
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles SERVER1.Click
         SERVER1.Enabled = False
         SERVER2.Enabled = False
