@@ -794,7 +794,7 @@ Public Class Form1
     Private Sub MENU_MUNDOS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MENU_MUNDOS.Click
     End Sub
 
-    Private Sub PictureBox5_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOTAO_CLOSE.Click
+    Private Sub BOTAO_CLOSE_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BOTAO_CLOSE.Click
         Me.Close()
     End Sub
 
@@ -804,10 +804,10 @@ Public Class Form1
     Private Sub BOTAO_NOTIFICACOES_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelMundo.Paint
+    Private Sub PanelMundo_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelMundo.Paint
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerSlide.Tick
+    Private Sub TimerSlide_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles TimerSlide.Tick
         If expanding Then
             PanelMundo.Width += 20 ' Ajusta a velocidade de expansão
             If PanelMundo.Width >= 240 Then ' Ajusta a largura máxima final
@@ -833,7 +833,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles ABRIR_JOGO.Click
+    Private Sub ABRIR_JOGO_Click(sender As Object, e As EventArgs) Handles ABRIR_JOGO.Click
         OpenGame()
     End Sub
 
@@ -853,7 +853,7 @@ Public Class Form1
     End Sub
 
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles ATUALIZAR_JOGO.Click
+    Private Sub ATUALIZAR_JOGO_Click(sender As Object, e As EventArgs) Handles ATUALIZAR_JOGO.Click
         If Label5.Text = 0 Then
 
 
@@ -1306,7 +1306,7 @@ Public Class Form1
 
 
     End Sub
-    Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles SERVER1.Click
+    Private Sub SERVER1_Click(sender As Object, e As EventArgs) Handles SERVER1.Click
         SERVER1.Enabled = False
         SERVER2.Enabled = False
         sURLGITHUB.Text = sURLGITHUB1
@@ -1356,7 +1356,7 @@ Public Class Form1
         Me.WindowState = FormWindowState.Minimized
     End Sub
 
-    Private Sub PictureBox2_Click(sender As Object, e As EventArgs) Handles SERVER2.Click
+    Private Sub SERVER2_Click(sender As Object, e As EventArgs) Handles SERVER2.Click
         SERVER1.Enabled = False
         SERVER2.Enabled = False
         sURLGITHUB.Text = sURLGITHUB2
