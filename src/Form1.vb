@@ -354,12 +354,6 @@ Public Class Form1
 
         ' Atualiza o texto do Label
         UpdateProgress(e.BytesReceived, e.TotalBytesToReceive)
-
-        ' Calcula a porcentagem de progresso
-        If e.TotalBytesToReceive > 0 Then
-            Dim progress As Integer = CInt((e.BytesReceived * 100) / e.TotalBytesToReceive)
-
-        End If
     End Sub
     Private Sub ContaArquivosDownload(Tipo As String)
         Dim arquivoUpdateInfo As String = ""
@@ -410,17 +404,13 @@ Public Class Form1
 
             ' Busca pelo nome do arquivo na linha atual do segundo arquivo de atualização
             If line.StartsWith(lineFileName1) Then
-                ' Extrai o nome do arquivo de ambas as fontes
-                Dim nameFile1 = lineFileName1
-
                 Dim posicaoMd5 As Integer = line.IndexOf("--")
                 If posicaoMd5 > 0 Then
                     ' Extrai o MD5 encontrado no segundo arquivo
-                    Dim nameFile2 = line.Substring(0, posicaoMd5).Trim()
                     Dim md5File2 = line.Substring(posicaoMd5).Replace("--", "").Trim()
 
                     ' Remove espaços em branco e traços indesejados dos caminhos e hashes
-                    Dim nameFileFull1 = nameFile1.Replace(" ", "")
+                    Dim nameFileFull1 = lineFileName1.Replace(" ", "")
                     Dim md5FileFull2 = md5File2.Replace("-", "").Replace(" ", "")
 
                     ' Constrói o caminho completo para o primeiro arquivo
@@ -436,7 +426,7 @@ Public Class Form1
                         If getFileMd5(diretorioTotalMD5) <> md5FileFull2 Then
                             counterNaoExistente += 1
                             ListBox1.Items.Insert(0, nameFileFull1)
-                            MsgBox(nameFile1 & " Não funciona")
+                            MsgBox(lineFileName1 & " Não funciona")
                         End If
                     End If
                 End If
@@ -640,7 +630,7 @@ Public Class Form1
                 ATUALIZAR_JOGO.Visible = False
                 DESINSTALAR_JOGO.Enabled = True
                 DESINSTALAR_JOGO.Visible = True
-                ProgressBar1.Maximum = "0"
+                ProgressBar1.Maximum = 0
                 SERVER1.Enabled = True
                 SERVER2.Enabled = True
                 EN_BANDEIRA.Enabled = True
@@ -1246,12 +1236,10 @@ Public Class Form1
             End Try
         Next
 
-        Dim fileNameWithoutZip As String = Path.GetFileNameWithoutExtension(nomeArquivo)
-
         ' Certifica-se de que o diretório existe antes de criar o arquivo
         System.IO.Directory.CreateDirectory(GetDiretorioClient & "/update")
         System.IO.File.WriteAllText(System.IO.Path.Combine(GetDiretorioClient() &
-"/", "update", fileNameWithoutZip & ".log"),
+"/", "update", nomeBase & ".log"),
 "completed")
     End Sub
 
@@ -1397,7 +1385,7 @@ Public Class Form1
 
         ' Construir o caminho do arquivo
         Try
-            Dim caminho As String = Path.Combine(New String() {GetDiretorioClient & "/update/fileVersion.inf"})
+            Dim caminho As String = GetDiretorioClient() & "/update/fileVersion.inf"
             If File.Exists(caminho) Then
                 fileVersionContent = File.ReadAllText(caminho).Trim()
             Else
