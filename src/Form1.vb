@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Net
-Imports System.IO.Compression ' Adicionando para extrair arquivos .zip
-Imports System.Security.Cryptography ' Adicionando para calcular md5 do file exe
+Imports System.IO.Compression ' Para extrair arquivos .zip
+Imports System.Security.Cryptography ' Para calcular o MD5 dos arquivos do client
 Imports Microsoft.Web.WebView2.WinForms
 Imports Microsoft.Web.WebView2.Core
 Public Class Form1
@@ -233,7 +233,7 @@ Public Class Form1
         End Using
     End Function
 
-    ' Novo método para criar bolinhas de navegação
+    ' Cria as bolinhas de navegação
     Private Sub CriarBolinhas()
         Dim totalBannersWidth As Integer = listaBanners.Count * 20
         Dim startX As Integer = (Banners.Width - totalBannersWidth) \ 2
@@ -266,7 +266,7 @@ Public Class Form1
         TimerBanner_Tick(Nothing, Nothing)
     End Sub
 
-    ' Novo método para criar setas de navegação
+    ' Cria as setas de navegação
     Private Sub CriarSetas()
         ' Seta para esquerda
         Dim btnAnterior As New Button()
@@ -572,8 +572,6 @@ Public Class Form1
 
                 ATUALIZAR_JOGO.Visible = True
                 ATUALIZAR_JOGO.Enabled = True
-
-                ' LABEL2 VERSION CLIENT
 
                 Label1.Visible = False
                 Label5.Text = 0
@@ -991,8 +989,6 @@ Public Class Form1
             DESINSTALAR_JOGO.Enabled = False
             DESINSTALAR_JOGO.Visible = False
 
-            ' LABEL2 VERSION CLIENT
-
             Label4.Text = 1 'INSTALLED OR UPDATE
         Else
             DESINSTALAR_JOGO.Enabled = True
@@ -1019,8 +1015,6 @@ Public Class Form1
             ATUALIZAR_JOGO.Enabled = True
             DESINSTALAR_JOGO.Enabled = False
             DESINSTALAR_JOGO.Visible = False
-
-            ' LABEL2 VERSION CLIENT
 
             Label4.Text = 1 'INSTALLED OR UPDATE
 
